@@ -25,7 +25,6 @@ Public Class Engine
 
     Private ReadOnly browser As Engine
     Private loadFinished As LoadFinishedEventHandler
-    Private url As String
     Private page As String
 
     Public Sub New(ByVal proxiedType As Type, ByVal owner As Engine)
@@ -70,6 +69,7 @@ Public Class Engine
     End Function
 
     Private Sub Go(ByVal address As String)
+        Dim url As String = address
         If address = "" Then
             url = "about:blank"
             page = ""
@@ -82,7 +82,6 @@ Public Class Engine
                     page = failure.Message
                 End Try
             End Using
-            url = address
         End If
         If loadFinished IsNot Nothing Then loadFinished(GetTransparentProxy(), New LoadFinishedEventArgs(url))
     End Sub
