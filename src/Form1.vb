@@ -1,5 +1,5 @@
 Public Class Form1
-    Dim strSource As String
+    Dim strSource As String = ""
     Private Sub cmdGO_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdGO.Click
         wbWeb.Navigate(txtUrl.Text)
         ' Pumping messages lets the page finish loading before DocumentText is read.
@@ -17,10 +17,9 @@ Public Class Form1
         Dim myArray() As String
         myArray = strSource.Split(myDelimiter, StringSplitOptions.None)
         For i = 0 To UBound(myArray)
-            ' Keeps the last six characters before each delimiter, e.g. "x0.9123" gives "0.9123".
-            ' Every piece, including the one after the last delimiter, needs at least six
-            ' characters.
-            myArray(i) = myArray(i).Substring(Len(myArray(i)) - 6)
+            ' Keeps the last six characters before each delimiter, e.g. "x0.9123" gives "0.9123";
+            ' a shorter piece, such as the one after a last delimiter that ends the page, stays whole.
+            myArray(i) = Strings.Right(myArray(i), 6)
             rtbResult.Text = rtbResult.Text & vbNewLine & myArray(i)
 
         Next

@@ -41,6 +41,12 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ExtractFirstListsTheSixCharactersBeforeEachRateEnd()
+        ' Before GO the page is empty: one empty line, no crash.
+        Using form As New Form1
+            form.Show()
+            form.extract.PerformClick()
+            Assert.Equal({"", ""}, form.rtbResult.Lines)
+        End Using
         Using form As Form1 = LoadedForm()
             form.extract.PerformClick()
             Assert.Equal({"", "0.9123", "151.27", "/html>"}, form.rtbResult.Lines)
@@ -49,6 +55,12 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub ExtractSecondListsOnlyTheShortCurrencyNames()
+        ' Before GO the page is empty: one empty line, no crash.
+        Using form As New Form1
+            form.Show()
+            form.cmdExtractTwo.PerformClick()
+            Assert.Equal({"", ""}, form.rtbResult.Lines)
+        End Using
         Using form As Form1 = LoadedForm()
             form.cmdExtractTwo.PerformClick()
             Assert.Equal({"", "Euro", "Yen"}, form.rtbResult.Lines)
