@@ -25,7 +25,7 @@ Public Class Form1
         Next
     End Sub
 
-    Private Sub cmdExtarctTwo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExtractTwo.Click
+    Private Sub cmdExtractTwo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdExtractTwo.Click
         Dim myStr() As String
         Dim strDelimiter(1) As String
         Dim i As Integer
